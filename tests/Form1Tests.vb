@@ -166,7 +166,7 @@ Public Class Form1Tests
             Assert.Equal("Programmed by NightOwl, Graphics by PixelFox", Answer(form.btn_GGBrowse))
         End Using
         Dim deadline = Now.AddSeconds(10)
-        While Not IO.File.Exists(opened) AndAlso Now < deadline
+        While Not (IO.File.Exists(opened) AndAlso New IO.FileInfo(opened).Length > 0) AndAlso Now < deadline
             Threading.Thread.Sleep(100)
         End While
         Assert.Equal("http://www.alarmsite.example/index.php", IO.File.ReadAllText(opened).Trim())
