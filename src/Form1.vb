@@ -31,12 +31,14 @@ Public Class Form1
         tmr_Alarm.Enabled = True
 
         If txt_alarmTime.Text = "" Then
+            tmr_Alarm.Enabled = False
             MessageBox.Show("Please enter a wakeup time. This follows military time. 00:00:00", "Error")
             txt_alarmTime.Text = "00:00:00"
             txt_alarmTime.Focus()
             Exit Sub
 
         ElseIf txt_alarmTime.Text = "00:00:00" Then
+            tmr_Alarm.Enabled = False
             MessageBox.Show("Please put in a wake up time", "Error")
             txt_alarmTime.Focus()
         End If

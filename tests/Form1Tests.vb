@@ -97,7 +97,9 @@ Public Class Form1Tests
             form.txt_alarmTime.Text = ""
             Assert.Equal("Please enter a wakeup time. This follows military time. 00:00:00", Answer(form.btn_startAlarm))
             Assert.Equal("00:00:00", form.txt_alarmTime.Text)
+            Assert.False(form.tmr_Alarm.Enabled)
             Assert.Equal("Please put in a wake up time", Answer(form.btn_startAlarm))
+            Assert.False(form.tmr_Alarm.Enabled)
         End Using
     End Sub
 
